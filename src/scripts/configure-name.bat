@@ -1,0 +1,2 @@
+@echo off
+netsh wlan set hostednetwork ssid=%1

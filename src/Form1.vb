@@ -189,10 +189,12 @@ Public Class Form1
 
     'check events when closing the form
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        'an exit call (Application.Exit) closes the form and ends the program
+        If e.CloseReason = CloseReason.ApplicationExitCall Then Exit Sub
         'hide app from the taskbar when it is closed instead of the default behaviour
         e.Cancel = True
-        ' The close is always cancelled, so closing the form, including Me.Close from minBtn and
-        ' the tray menu, only hides it to the tray. The network stays up.
+        ' Any other close, including Me.Close from minBtn and the tray menu, is cancelled and only
+        ' hides the form to the tray. The network stays up.
         Me.WindowState = FormWindowState.Minimized
         Me.ShowInTaskbar = False
         ShowAlvitecToolStripMenuItem.Text = "إظهار Aldatra"
@@ -247,7 +249,6 @@ Public Class Form1
 
         'end all active processes of the program
         Application.Exit()
-        Application.DoEvents()
         Application.Exit()
 
     End Sub

@@ -1,3 +1,6 @@
+'the forms share one screen and one list of open forms, so the tests run one at a time
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ' How the tests run the program: a working directory laid out as the start command lays it, the
 ' http_proxy setting pointed at this machine, and message boxes closed and read.
 Public Module Host

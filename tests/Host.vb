@@ -67,6 +67,24 @@ Public Module Host
         Return seen
     End Function
 
+    'runs show, which opens a modal T, and answers that dialog once it is open
+    Public Sub Answer(Of T As Form)(ByVal show As Action, ByVal reply As Action(Of T))
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   Dim dialog = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
+                                   If dialog IsNot Nothing Then
+                                       timer.Stop()
+                                       reply(dialog)
+                                   End If
+                               End Sub
+        timer.Start()
+        Try
+            show()
+        Finally
+            timer.Dispose()
+        End Try
+    End Sub
+
 End Module
 
 'an HTTP server on this machine at the port that http_proxy names, answering every request

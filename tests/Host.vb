@@ -17,7 +17,7 @@ Public Module Host
     End Sub
 
     'a fresh working directory with the stand-ins of stubs/, made the current one
-    Public Function NewWorkdir() As String
+    Public Sub NewWorkdir()
         Dim stubs As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs"))
         Dim dir As String = Path.Combine(Path.GetTempPath(), "aldatra-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Path.Combine(dir, "bin"))
@@ -26,14 +26,12 @@ Public Module Host
         Next
         File.Copy(Path.Combine(stubs, "ncpa.cpl"), Path.Combine(dir, "ncpa.cpl"))
         Environment.CurrentDirectory = dir
-        Return dir
-    End Function
+    End Sub
 
-    'Form1 loaded as the program loads it, in a fresh working directory, with what is saved there
-    Public Function StartForm1(Optional ByVal savedName As String = Nothing, Optional ByVal savedPass As String = Nothing) As Form1
+    'Form1 loaded as the program loads it, in a fresh working directory that prepare fills first
+    Public Function StartForm1(Optional ByVal prepare As Action = Nothing) As Form1
         NewWorkdir()
-        If savedName IsNot Nothing Then File.WriteAllText(Path.Combine("bin", "wname.txt"), savedName)
-        If savedPass IsNot Nothing Then File.WriteAllText(Path.Combine("bin", "wpass.txt"), savedPass)
+        If prepare IsNot Nothing Then prepare()
         Dim form As New Form1()
         form.Show()
         Application.DoEvents()
@@ -48,38 +46,36 @@ Public Module Host
     'runs action, closing each message box that it opens; gives their captions and texts
     Public Function MessageBoxes(ByVal action As Action) As List(Of String)
         Dim seen As New List(Of String)
-        Dim timer As New Timer With {.Interval = 100}
-        AddHandler timer.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                       If f.GetType().Name = "MessageBoxForm" Then
-                                           Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
-                                           seen.Add(f.Text & ": " & CStr(text))
-                                           f.Close()
-                                       End If
-                                   Next
-                               End Sub
-        timer.Start()
-        Try
-            action()
-        Finally
-            timer.Dispose()
-        End Try
+        WhileRunning(action, Sub(timer)
+                                 For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                     If f.GetType().Name = "MessageBoxForm" Then
+                                         Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
+                                         seen.Add(f.Text & ": " & CStr(text))
+                                         f.Close()
+                                     End If
+                                 Next
+                             End Sub)
         Return seen
     End Function
 
     'runs show, which opens a modal T, and answers that dialog once it is open
     Public Sub Answer(Of T As Form)(ByVal show As Action, ByVal reply As Action(Of T))
+        WhileRunning(show, Sub(timer)
+                               Dim dialog = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
+                               If dialog IsNot Nothing Then
+                                   timer.Stop()
+                                   reply(dialog)
+                               End If
+                           End Sub)
+    End Sub
+
+    'runs action while tick runs every 100 ms on this thread, also inside the modal loops it opens
+    Private Sub WhileRunning(ByVal action As Action, ByVal tick As Action(Of Timer))
         Dim timer As New Timer With {.Interval = 100}
-        AddHandler timer.Tick, Sub()
-                                   Dim dialog = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
-                                   If dialog IsNot Nothing Then
-                                       timer.Stop()
-                                       reply(dialog)
-                                   End If
-                               End Sub
+        AddHandler timer.Tick, Sub() tick(timer)
         timer.Start()
         Try
-            show()
+            action()
         Finally
             timer.Dispose()
         End Try

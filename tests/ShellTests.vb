@@ -5,10 +5,7 @@ Public Class ShellTests
         Using StartForm1()
             Assert.Equal({"Aldatra Connection"}, File.ReadAllLines("connections.txt"))
         End Using
-        NewWorkdir()
-        File.WriteAllLines("connections.txt", {"Local Area Connection", "Home Wi-Fi"})
-        Using form As New Form1()
-            form.Show()
+        Using StartForm1(Sub() File.WriteAllLines("connections.txt", {"Local Area Connection", "Home Wi-Fi"}))
             Assert.Equal({"Local Area Connection", "Home Wi-Fi"}, File.ReadAllLines("connections.txt"))
         End Using
     End Sub

@@ -18,7 +18,10 @@ Public Class StartTests
 
     <Fact>
     Public Sub StartShowsTheSavedNameAndPassword()
-        Using form = StartForm1("HomeNet", "secret99")
+        Using form = StartForm1(Sub()
+                                    File.WriteAllText(Path.Combine("bin", "wname.txt"), "HomeNet")
+                                    File.WriteAllText(Path.Combine("bin", "wpass.txt"), "secret99")
+                                End Sub)
             Assert.Equal("HomeNet", form.wnameTxt.Text)
             Assert.Equal("secret99", form.passTxt.Text)
         End Using

@@ -4,7 +4,8 @@ Public Class TrayTests
     Public Sub MinimizeHidesToTheTrayAndTheTrayShowsAndHidesAgain()
         Using form = StartForm1()
             'Mono raises Load again when showing re-creates the window, and as no virtual adapter
-            'is seen here, checkVWifiInstalled would end the program; stand for a machine that has it
+            'is seen here, checkVWifiInstalled would then end the program: set its flag as on a
+            'machine that has the adapter
             GetType(Form1).GetField("isVwifiInstalled", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(form, True)
             Dim item = form.ShowAlvitecToolStripMenuItem
             form.minBtn.PerformClick()

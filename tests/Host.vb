@@ -21,7 +21,8 @@ Public Module Host
         Dim stubs As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs"))
         Dim dir As String = Path.Combine(Path.GetTempPath(), "aldatra-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Path.Combine(dir, "bin"))
-        For Each f As String In Directory.GetFiles(Path.Combine(stubs, "bin"))
+        'the stand-ins alone, not the files that a run from stubs/ leaves beside them
+        For Each f As String In Directory.GetFiles(Path.Combine(stubs, "bin"), "*.bat").Concat({Path.Combine(stubs, "bin", "hostednetwork.sh")})
             File.Copy(f, Path.Combine(dir, "bin", Path.GetFileName(f)))
         Next
         File.Copy(Path.Combine(stubs, "ncpa.cpl"), Path.Combine(dir, "ncpa.cpl"))

@@ -16,11 +16,9 @@ Public Class Dialog1
         Catch ex As Exception
             Try
                 If ComboBox1.SelectedIndex = 0 Then
-                    ' This relative path resolves against the current working directory, not
-                    ' DirectoryPath.
-                    Process.Start("help\manual-ar.pdf")
+                    Process.Start(My.Application.Info.DirectoryPath & "\help\manual-ar.pdf")
                 ElseIf ComboBox1.SelectedIndex = 1 Then
-                    Process.Start("help\manual-en.pdf")
+                    Process.Start(My.Application.Info.DirectoryPath & "\help\manual-en.pdf")
                 End If
             Catch ex2 As Exception
                 MessageBox.Show("الرجاء تثبيت برنامج Adobe Reader لفتح ملف المساعدة", " خطأ", MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -329,6 +329,9 @@ Public Class Form1
 
     'do the start/Stop operations
     Private Sub startBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles startBtn.Click
+        'pasted text may hold other characters than typing lets through: keep what the scripts get
+        wnameTxt.Text = System.Text.RegularExpressions.Regex.Replace(wnameTxt.Text, "[^A-Za-z0-9]", "")
+        passTxt.Text = System.Text.RegularExpressions.Regex.Replace(passTxt.Text, "[^A-Za-z0-9]", "")
         'check password and network name length, then proceed if OK
 
         If checkLength() = False Then
@@ -365,6 +368,7 @@ Public Class Form1
                 statusLbl.ForeColor = Color.OrangeRed
                 runProcess.Start()
                 runProcess.WaitForExit()
+                runProcess.Dispose()
                 updateNetworksStatus()
                 startBtn.Enabled = True
                 ' updateNetworksStatus has just rewritten the button text. If it still offers
@@ -381,6 +385,8 @@ Public Class Form1
 
             Catch ex As Exception
                 MessageBox.Show(ex.Message, " Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                updateNetworksStatus()
+                startBtn.Enabled = True
 
             End Try
 
@@ -405,6 +411,8 @@ Public Class Form1
 
             Catch ex As Exception
                 MessageBox.Show(ex.Message, " Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                updateNetworksStatus()
+                startBtn.Enabled = True
 
             End Try
 
@@ -717,7 +725,7 @@ Public Class Form1
 
     'check if internet connection is available with API
     'API DECLARATIONS
-    Private Declare Function InternetCheckConnection Lib "wininet.dll" Alias "InternetCheckConnectionA" (ByVal lpszUrl As String, ByVal dwFlags As Long, ByVal dwReserved As Long) As Boolean
+    Private Declare Function InternetCheckConnection Lib "wininet.dll" Alias "InternetCheckConnectionA" (ByVal lpszUrl As String, ByVal dwFlags As Integer, ByVal dwReserved As Integer) As Boolean
 
     Private Function InternetConnectionAvailable() As Boolean
         Dim sDomain As String

@@ -9,7 +9,7 @@
 #include <unistd.h>
 #include <sys/socket.h>
 
-int InternetCheckConnectionA(const char *url, unsigned long long flags, unsigned long long reserved)
+int InternetCheckConnectionA(const char *url, unsigned int flags, unsigned int reserved)
 {
     const char *proxy = getenv("http_proxy");
     const char *start, *end, *colon;

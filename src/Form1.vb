@@ -734,6 +734,6 @@ Public Class Form1
 
         ' The API result feeds isNetOn through checkInternet, and that drives the internet label
         ' only.
-        InternetConnectionAvailable = InternetCheckConnection(sDomain, 1&, 0&)
+        InternetConnectionAvailable = InternetCheckConnection(sDomain, 1, 0)
     End Function
 End Class

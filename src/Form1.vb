@@ -148,7 +148,6 @@ Public Class Form1
 
 
         'detect the working area of the screen
-        Dim primaryWidth As Integer = Screen.PrimaryScreen.WorkingArea.Width
         ' The form is placed at the bottom-left of the working area. For example, a working height
         ' of 1040 and a borderless form height of 370 give y = 670.
         Dim primaryHeight As Integer = Screen.PrimaryScreen.WorkingArea.Height
